@@ -1,0 +1,6 @@
+'reference => Microsoft.WindowsCE.Forms
+
+Partial Public Class frmSolteViaPPC
+    Inherits System.Windows.Forms.Form
+
+End Class
