@@ -43,7 +43,7 @@ Public Class frmShareware
 
     Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
 
-        Call frmSolteViaPPC.ShowAuthorize()
+        Call SolteVia.frmSolteViaPPC.ShowAuthorize()
 
         ' gbAuthorized is read again after ShowAuthorize returns, so the text changes only when
         ' registration took effect. Otherwise the old text stays.
