@@ -80,7 +80,7 @@ Public Class frmShareware
 
         ' Shows both email addresses and the price, which the other two layouts omit.
         txtSharewaredescribe.Text = "Product: SolteVia" & ControlChars.CrLf & "Version: " & gsVersion _
-        & ControlChars.CrLf & ControlChars.CrLf & sShareware & ControlChars.CrLf & ControlChars.CrLf & "Website:" + ControlChars.CrLf + gsWebsite & ControlChars.CrLf & ControlChars.CrLf & "Email 1: " + gsEmail & ControlChars.CrLf & "Email 2: " + gsYahooEmail & ControlChars.CrLf & ControlChars.CrLf & sAddress & ControlChars.CrLf & ControlChars.CrLf & "Price $15.00" & ControlChars.CrLf & ControlChars.CrLf & "Note: Windows version also available at no additional charge to registered users." & ControlChars.CrLf
+        & ControlChars.CrLf & ControlChars.CrLf & sShareware & ControlChars.CrLf & ControlChars.CrLf & "Website:" + ControlChars.CrLf + gsWebsite & ControlChars.CrLf & ControlChars.CrLf & "Email 1: " + gsEmail & ControlChars.CrLf & "Email 2: " + gsYahooEmail & ControlChars.CrLf & ControlChars.CrLf & gsAddress & ControlChars.CrLf & ControlChars.CrLf & "Price $15.00" & ControlChars.CrLf & ControlChars.CrLf & "Note: Windows version also available at no additional charge to registered users." & ControlChars.CrLf
 
     End Sub
 

@@ -355,7 +355,7 @@ Partial Public Class frmSolteViaPPC
 
     Private Sub Form_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        ExitProgram()
+        WriteInitFile()
 
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class frmSolteViaPPC
 
         Dim strDirectoryFolder As String
         Dim strInitfilePath As String
-        strDirectoryFolder = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        strDirectoryFolder = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         strInitfilePath = "\tconvert_dat.dat"
         strInitfilePath = strDirectoryFolder & strInitfilePath
 
@@ -453,7 +453,7 @@ Partial Public Class frmSolteViaPPC
         Dim strDirectoryFolder As String
         Dim strLine As String
         Dim strInitfilePath As String
-        strDirectoryFolder = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        strDirectoryFolder = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
 
         Dim sr As StreamReader = Nothing
 
@@ -476,7 +476,7 @@ Partial Public Class frmSolteViaPPC
                         Select Case result(0)
                             ' Read the parameters from the initialzation file
                             Case "/CalcNumber"
-                                sNumberPad1 = result(1)
+                                sNumberPad2 = result(1)
 
                             Case "/M1"
                                 sM1 = result(1)
