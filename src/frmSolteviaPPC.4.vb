@@ -61,7 +61,9 @@ Partial Public Class frmSolteViaPPC
         End If
 
         If gbAuthorized = False And gbTrial = False Then
-            Call ExitProgram()
+            ' Queued for the message loop, since ending the program while Load is still creating
+            ' the window leaves Mono's form half-built.
+            BeginInvoke(New MethodInvoker(AddressOf ExitProgram))
         End If
 
         ' Set last, so it stays False while the handlers fired during Load are running.
