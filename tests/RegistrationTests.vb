@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>Registration: how it is reached and what it refuses. No key tried here is valid.</summary>
 Public Class RegistrationTests
     <Theory>

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>The settings file, Reset All and Exit.</summary>
 Public Class SettingsTests
     <Fact>

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>Start, trial bookkeeping and trial expiry.</summary>
 Public Class StartTests
     <Fact>
