@@ -118,53 +118,73 @@ Partial Public Class frmSolteViaPPC
                     bSuccess = True
                     sNumberPad2 = CStr(System.Math.Log10(CDec(sNoFormatCalcDisplay)))
                     sLastOperator = "Log"
-                ' The angle is converted to radians only for DEG (pi/180) or GRAD (pi/200). Any
-                ' other sDRG value, including an unset one, is taken as radians. For example, 90
-                ' in DEG becomes about 1.5708, and sin gives 1. Each step passes through CStr, so
-                ' values keep only Double string precision.
+                ' The forward functions convert the angle to radians first, only for DEG (pi/180)
+                ' or GRAD (pi/200); the inverse functions turn their result from radians into DEG
+                ' (180/pi) or GRAD (200/pi) in the same step. Any other sDRG value, including an
+                ' unset one, is taken as radians. For example, 90 in DEG becomes about 1.5708, and
+                ' sin gives 1; 1 INV sin gives 90. Each step passes through CStr, so values keep
+                ' only Double string precision.
                 Case "Sin" 'Is rad by default.  Add conversion factors if in deg or grad
                     bSuccess = True
                     sNumberPad2 = sNoFormatCalcDisplay
-                    If sDRG = "DEG" Then
-                        sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
-                    ElseIf sDRG = "GRAD" Then
-                        sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
-                    End If
                     If Not bINV Then
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
+                        End If
                         sNumberPad2 = CStr(System.Math.Sin(CDec(sNumberPad2)))
                         sLastOperator = "Sin"
                     Else 'Inverse function
-                        sNumberPad2 = CStr(System.Math.Asin(CDec(sNumberPad2)))
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(180 / System.Math.PI * System.Math.Asin(CDec(sNumberPad2)))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(200 / System.Math.PI * System.Math.Asin(CDec(sNumberPad2)))
+                        Else
+                            sNumberPad2 = CStr(System.Math.Asin(CDec(sNumberPad2)))
+                        End If
                         sLastOperator = "Asin"
                     End If
                 Case "Cos"
                     bSuccess = True
                     sNumberPad2 = sNoFormatCalcDisplay
-                    If sDRG = "DEG" Then
-                        sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
-                    ElseIf sDRG = "GRAD" Then
-                        sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
-                    End If
                     If Not bINV Then
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
+                        End If
                         sNumberPad2 = CStr(System.Math.Cos(CDec(sNumberPad2)))
                         sLastOperator = "Cos"
                     Else 'Inverse function
-                        sNumberPad2 = CStr(System.Math.Acos(CDec(sNumberPad2)))
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(180 / System.Math.PI * System.Math.Acos(CDec(sNumberPad2)))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(200 / System.Math.PI * System.Math.Acos(CDec(sNumberPad2)))
+                        Else
+                            sNumberPad2 = CStr(System.Math.Acos(CDec(sNumberPad2)))
+                        End If
                         sLastOperator = "Acos"
                     End If
                 Case "Tan"
                     bSuccess = True
                     sNumberPad2 = sNoFormatCalcDisplay
-                    If sDRG = "DEG" Then
-                        sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
-                    ElseIf sDRG = "GRAD" Then
-                        sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
-                    End If
                     If Not bINV Then
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(System.Math.PI / 180 * CDec(sNumberPad2))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(System.Math.PI / 200 * CDec(sNumberPad2))
+                        End If
                         sNumberPad2 = CStr(System.Math.Tan(CDec(sNumberPad2)))
                         sLastOperator = "Tan"
                     Else 'Inverse function
-                        sNumberPad2 = CStr(System.Math.Atan(CDec(sNumberPad2)))
+                        If sDRG = "DEG" Then
+                            sNumberPad2 = CStr(180 / System.Math.PI * System.Math.Atan(CDec(sNumberPad2)))
+                        ElseIf sDRG = "GRAD" Then
+                            sNumberPad2 = CStr(200 / System.Math.PI * System.Math.Atan(CDec(sNumberPad2)))
+                        Else
+                            sNumberPad2 = CStr(System.Math.Atan(CDec(sNumberPad2)))
+                        End If
                         sLastOperator = "Atan"
                     End If
                 Case "SetTaxRate"
