@@ -200,13 +200,13 @@ Partial Public Class frmSolteViaPPC
         sToUnitText(17) = "W/cm²-C°"
         cboToUnit.Items.Add("watt per sq millimeter deg C,  W/mm²-C°")
         sToUnitText(18) = "W/mm²-C°"
-        ' The Btu rows are the heat-flux factors times 1.8 because they are per Fahrenheit degree:
-        ' 0.316998330628151 × 1.8 = 0.5705969951.... The rows per Celsius degree reuse the
+        ' The Btu rows are the heat-flux factors divided by 1.8 because they are per Fahrenheit degree:
+        ' 0.316998330628151 / 1.8 = 0.1761101836.... The rows per Celsius degree reuse the
         ' heat-flux factors unchanged.
-        dblConvFact(1) = 0.570596995130671D
-        dblConvFact(2) = 0.570978847804278D
-        dblConvFact(3) = 0.00396247913285189D
-        dblConvFact(4) = 0.00396513088752971D
+        dblConvFact(1) = 0.176110183682306D
+        dblConvFact(2) = 0.176228039445764D
+        dblConvFact(3) = 0.00122298738668268D
+        dblConvFact(4) = 0.00122380582948448D
         dblConvFact(5) = 0.0000238845896627496D
         dblConvFact(6) = 0.0000238902957618615D
         dblConvFact(7) = 0.0000239005736137667D

@@ -13,6 +13,10 @@ Public Class UnitsTests
                 form.cboCategory.SelectedItem = "Units"
                 Assert.Equal(44, form.cboConvertCat.Items.Count)
                 Assert.True(form.pnlConvertUnits.Visible)
+                Choose(form, "Heat Transfer Coef.", 16, 0)
+                form.txtUnitNumber1.Focus()
+                Press(form.btnClear, form.btn1)
+                Assert.Equal("0.1761101837", form.txtUnitNumber2.Text)
                 Choose(form, "Length - Distance", 8, 11)
                 form.txtUnitNumber1.Focus()
                 Press(form.btnClear, form.btn2)
