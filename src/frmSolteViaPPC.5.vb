@@ -93,7 +93,7 @@ Partial Public Class frmSolteViaPPC
                     System.Globalization.NumberStyles.AllowTrailingSign Or System.Globalization.NumberStyles.AllowDecimalPoint Or _
                     System.Globalization.NumberStyles.AllowThousands)
 
-            dblFromNumber = CDec(txtFromNumber.Text)
+            dblFromNumber = CDec(x)
             ValidateInput = True
             bValidateInput = True
 
@@ -106,7 +106,7 @@ Partial Public Class frmSolteViaPPC
                 System.Globalization.NumberStyles.AllowTrailingWhite Or System.Globalization.NumberStyles.AllowLeadingSign Or _
                 System.Globalization.NumberStyles.AllowDecimalPoint Or System.Globalization.NumberStyles.AllowExponent)
 
-                dblFromNumber = CDec(txtFromNumber.Text)
+                dblFromNumber = CDec(x)
                 ValidateInput = True
                 bValidateInput = True
 

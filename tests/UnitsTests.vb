@@ -28,6 +28,12 @@ Public Class UnitsTests
                 Assert.Equal({"100", "26.6666666667"}, form.lstListPad.Items.Cast(Of String)())
                 form.cboCategory.SelectedItem = "Calculator"
                 Assert.Equal("100", form.txtCalcDisplay.Text)
+                ' The box typed into last is emptied by hand before going back to Calculator.
+                form.cboCategory.SelectedItem = "Units"
+                form.txtUnitNumber2.Text = ""
+                form.cboCategory.SelectedItem = "Calculator"
+                Press(form.btn2, form.btnPlus, form.btn3, form.btnEquals)
+                Assert.Equal("5", form.txtCalcDisplay.Text)
             End Sub)
     End Sub
 
