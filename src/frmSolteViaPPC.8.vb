@@ -174,15 +174,15 @@ Partial Public Class frmSolteViaPPC
                 bcboUnitUpate = False
                 cboFromUnit.SelectedIndex = iFromUnitHistory(Me.cboConvertCat.SelectedIndex)
                 cboToUnit.SelectedIndex = iToUnitHistory(Me.cboConvertCat.SelectedIndex)
-                ' The quick buttons are labelled from the fixed combos rather than from/to roles.
-                ' Both label arrays hold the same entries, so the result is the same.
-                btnRecordUnit1.Text = sFromUnitText(cboUnit1.SelectedIndex)
-                btnRecordUnit2.Text = sToUnitText(cboUnit2.SelectedIndex)
-                bcboUnitUpate = True
             Catch ex As ArgumentOutOfRangeException
                 cboFromUnit.SelectedIndex = 0
                 cboToUnit.SelectedIndex = 0
             End Try
+            ' The quick buttons are labelled from the fixed combos rather than from/to roles.
+            ' Both label arrays hold the same entries, so the result is the same.
+            btnRecordUnit1.Text = sFromUnitText(cboUnit1.SelectedIndex)
+            btnRecordUnit2.Text = sToUnitText(cboUnit2.SelectedIndex)
+            bcboUnitUpate = True
         Catch ex As Exception
             SetDefaultInitParameters()
         End Try

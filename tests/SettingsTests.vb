@@ -14,6 +14,8 @@ Public Class SettingsTests
                 form.cboCategory.SelectedItem = "Calculator"
                 Press(form.btnClear, form.btn4, form.btn2)
             End Sub)
+        ' A saved unit beyond its list: the category falls back to its first units.
+        File.WriteAllText(SettingsFile, File.ReadAllText(SettingsFile).Replace("!FromUnit;0;0", "!FromUnit;0;99"))
 
         Run(Sub(form)
                 Assert.Equal("42", form.txtCalcDisplay.Text)
@@ -25,6 +27,10 @@ Public Class SettingsTests
                 Assert.Equal("Length - Distance", form.cboConvertCat.Text)
                 Assert.Equal(40, form.cboUnit1.SelectedIndex)
                 Assert.Equal(11, form.cboUnit2.SelectedIndex)
+                form.cboConvertCat.SelectedItem = "Acceleration"
+                Assert.Equal("cm/s" & ChrW(178), form.btnRecordUnit1.Text)
+                form.cboUnit2.SelectedIndex = 1
+                Assert.Equal("ft/s" & ChrW(178), form.btnRecordUnit2.Text)
             End Sub)
     End Sub
 
