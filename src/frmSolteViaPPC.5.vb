@@ -551,7 +551,7 @@ Partial Public Class frmSolteViaPPC
 
         Catch ex As Exception
             MessageBox.Show("The initialization file could not be read properly. Press OK to reset initialization file and continue. Thank-you.", "Initialization File Reset")
-            sr.Close()
+            If Not sr Is Nothing Then sr.Close()
             If (System.IO.File.Exists(strInitfilePath) = True) Then
                 System.IO.File.Delete(strInitfilePath)
             End If
@@ -559,7 +559,7 @@ Partial Public Class frmSolteViaPPC
             SetDefaultInitParameters()
 
         Finally
-            If (System.IO.File.Exists(strInitfilePath) = True) Then
+            If Not sr Is Nothing Then
                 sr.Close()
             End If
         End Try

@@ -45,6 +45,15 @@ Public Class SettingsTests
         Assert.Equal("0", display)
         Assert.Contains("/Decimal; 4", File.ReadAllText(SettingsFile))
         Assert.Contains("/M1; 0", File.ReadAllText(SettingsFile))
+
+        ' A file that exists but cannot be opened is reset the same way.
+        Run(Sub(form) Press(form.btn7))
+        Shown.Clear()
+        Using locked As New FileStream(SettingsFile, FileMode.Open, FileAccess.Read, FileShare.None)
+            Run(Sub(form) display = form.txtCalcDisplay.Text)
+        End Using
+        Assert.Contains("The initialization file could not be read properly.", Shown(0))
+        Assert.Equal("0", display)
     End Sub
 
     <Fact>
