@@ -193,7 +193,7 @@ Partial Public Class frmSolteViaPPC
         sToUnitText(41) = "water in"
 
         '----- Volume Values -----
-        dblConvFact(1) = 198355.472456347D                  'bbl/a
+        dblConvFact(1) = 198487.092877397D                  'bbl/a
         dblConvFact(2) = 543.439650565334D                  'bbl/day
         dblConvFact(3) = 22.6433187735556D                  'bbl/hr
         dblConvFact(4) = 0.377388646225926D                 'bbl/min
