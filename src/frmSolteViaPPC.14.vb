@@ -428,8 +428,8 @@ Partial Public Class frmSolteViaPPC
             sFromUnitText(12) = "h"
             .Add("kilo,  k")
             sFromUnitText(13) = "k"
-            .Add("kibi,  ki")
-            sFromUnitText(14) = "ki"
+            .Add("kibi,  Ki")
+            sFromUnitText(14) = "Ki"
             .Add("mega,  M")
             sFromUnitText(15) = "M"
             .Add("mebi,  Mi")
@@ -486,8 +486,8 @@ Partial Public Class frmSolteViaPPC
             sToUnitText(12) = "h"
             .Add("kilo,  k")
             sToUnitText(13) = "k"
-            .Add("kibi,  ki")
-            sToUnitText(14) = "ki"
+            .Add("kibi,  Ki")
+            sToUnitText(14) = "Ki"
             .Add("mega,  M")
             sToUnitText(15) = "M"
             .Add("mebi,  Mi")
