@@ -57,6 +57,9 @@ Partial Public Class frmSolteViaPPC
             If sNumberPad2.StartsWith(",") = True Then
                 sNumberPad2 = "0" & sNumberPad2
             End If
+            If sNumberPad2.StartsWith("-,") = True Then
+                sNumberPad2 = "-0" & Mid(sNumberPad2, 2)
+            End If
 
             bNumberPadDecimal = False
             sNumberPad1 = ""

@@ -677,9 +677,12 @@ Partial Public Class frmSolteViaPPC
             If Me.sNumberPad2 = "" Then
                 Me.sNumberPad2 = "0"
             End If
-            ' A value such as .5 is shown as 0.5.
+            ' A value such as .5 is shown as 0.5, and -.5 as -0.5.
             If sNumberPad2.StartsWith(".") Then
                 Me.sNumberPad2 = "0" & Me.sNumberPad2
+            End If
+            If sNumberPad2.StartsWith("-.") Then
+                Me.sNumberPad2 = "-0" & Mid(Me.sNumberPad2, 2)
             End If
 
             Me.bNumberPadDecimal = False
