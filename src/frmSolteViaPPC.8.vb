@@ -213,16 +213,16 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("meter per second squared,  m/s" & ChrW(178)) : sToUnitText(6) = "m/s" & ChrW(178)
         cboToUnit.Items.Add("mile per hour second,  mi/(hr-s)") : sToUnitText(7) = "mi/(hr-s)"
         'Create Conversion Factors
-        dblConvFact(1) = CDec(100)
+        dblConvFact(1) = 100
         ' The base is m/s² at dblConvFact(7) = 1. For example, 1 m/s² = 100 cm/s², so 250 cm/s²
         ' gives 250 / 100 = 2.5 m/s².
-        dblConvFact(2) = CDec(3.28083989501312D)
-        dblConvFact(3) = CDec(0.101971621297793D)
-        dblConvFact(4) = CDec(39.3700787401575D)
-        dblConvFact(5) = CDec(3.6D)
-        dblConvFact(6) = CDec(1.9438444924406D)
-        dblConvFact(7) = CDec(1)
-        dblConvFact(8) = CDec(2.2369362920544D)
+        dblConvFact(2) = 3.28083989501312D
+        dblConvFact(3) = 0.101971621297793D
+        dblConvFact(4) = 39.3700787401575D
+        dblConvFact(5) = 3.6D
+        dblConvFact(6) = 1.9438444924406D
+        dblConvFact(7) = 1
+        dblConvFact(8) = 2.2369362920544D
     End Sub
 
     ''' <summary>
@@ -265,25 +265,25 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("semicircle") : sToUnitText(14) = "semicircle"
         cboToUnit.Items.Add("second,  s") : sToUnitText(15) = "s"
         'Create Conversion Factors
-        dblConvFact(1) = CDec(1000)
-        dblConvFact(2) = CDec(100)
-        dblConvFact(3) = CDec(0.159154943091895D)
+        dblConvFact(1) = 1000
+        dblConvFact(2) = 100
+        dblConvFact(3) = 0.159154943091895D
         ' For example, 1 rad = 57.2957795130823°, so 90° gives 90 / 57.2957795130823 ≈ 1.5708 rad.
-        dblConvFact(4) = CDec(57.2957795130823D)
-        dblConvFact(5) = CDec(63.6619772367581D)
-        dblConvFact(6) = CDec(1018.59163578813D)
-        dblConvFact(7) = CDec(636.61977236758D)
-        dblConvFact(8) = CDec(3437.74677078494D)
-        dblConvFact(9) = CDec(1.27323954473516D)
-        dblConvFact(10) = CDec(5.09295817894065D)
-        dblConvFact(11) = CDec(0.636619772367581D)
-        dblConvFact(12) = CDec(20.3718327157626D)
-        dblConvFact(13) = CDec(1)
+        dblConvFact(4) = 57.2957795130823D
+        dblConvFact(5) = 63.6619772367581D
+        dblConvFact(6) = 1018.59163578813D
+        dblConvFact(7) = 636.61977236758D
+        dblConvFact(8) = 3437.74677078494D
+        dblConvFact(9) = 1.27323954473516D
+        dblConvFact(10) = 5.09295817894065D
+        dblConvFact(11) = 0.636619772367581D
+        dblConvFact(12) = 20.3718327157626D
+        dblConvFact(13) = 1
         ' Circle and revolution share the factor 0.159154943091895, so converting between them
         ' returns the input unchanged.
-        dblConvFact(14) = CDec(0.159154943091895D)
-        dblConvFact(15) = CDec(0.318309886183791D)
-        dblConvFact(16) = CDec(206264.806247096D)
+        dblConvFact(14) = 0.159154943091895D
+        dblConvFact(15) = 0.318309886183791D
+        dblConvFact(16) = 206264.806247096D
     End Sub
 
     ''' <summary>
@@ -302,10 +302,10 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("revolution per minute squared,  rev/min" & ChrW(178)) : sToUnitText(2) = "rev/min" & ChrW(178)
         cboToUnit.Items.Add("revolution per second squared,  rev/s" & ChrW(178)) : sToUnitText(3) = "rev/s" & ChrW(178)
         'Create Conversion Factors
-        dblConvFact(1) = CDec(1)
-        dblConvFact(2) = CDec(9.54929658551372D)
-        dblConvFact(3) = CDec(572.957795130823D)
-        dblConvFact(4) = CDec(0.159154943091895D)
+        dblConvFact(1) = 1
+        dblConvFact(2) = 9.54929658551372D
+        dblConvFact(3) = 572.957795130823D
+        dblConvFact(4) = 0.159154943091895D
 
     End Sub
 
@@ -331,13 +331,13 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("revolution per minute,  rpm") : sToUnitText(5) = "rpm"
         cboToUnit.Items.Add("revolution per second,  rps (Hertz)") : sToUnitText(6) = "rps"
         'Create Conversion Factors
-        dblConvFact(1) = CDec(206264.806247096D)
-        dblConvFact(2) = CDec(3437.74677078494D)
-        dblConvFact(3) = CDec(57.2957795130823D)
-        dblConvFact(4) = CDec(1)
-        dblConvFact(5) = CDec(572.957795130823D)
-        dblConvFact(6) = CDec(9.54929658551372D)
-        dblConvFact(7) = CDec(0.159154943091895D)
+        dblConvFact(1) = 206264.806247096D
+        dblConvFact(2) = 3437.74677078494D
+        dblConvFact(3) = 57.2957795130823D
+        dblConvFact(4) = 1
+        dblConvFact(5) = 572.957795130823D
+        dblConvFact(6) = 9.54929658551372D
+        dblConvFact(7) = 0.159154943091895D
     End Sub
 
     ''' <summary>
@@ -400,36 +400,36 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("township") : sToUnitText(24) = "township"
         cboToUnit.Items.Add("tsubo") : sToUnitText(25) = "tsubo"
         'Create Conversion Factors
-        dblConvFact(1) = CDec(0.000247104393046628D)
-        dblConvFact(2) = CDec(0.01D)
+        dblConvFact(1) = 0.000247104393046628D
+        dblConvFact(2) = 0.01D
         ' 1E28 barn per m² is close to Decimal's maximum of about 7.9E28. A Decimal product with
         ' this factor overflows once the other operand exceeds about 7.9.
-        dblConvFact(3) = CDec(10000000000000000000000000000D)
-        dblConvFact(4) = CDec(1973.52524138999D)
-        dblConvFact(5) = CDec(1273239544735.16D)
-        dblConvFact(6) = CDec(1973525241.3899D)
-        dblConvFact(7) = CDec(1273239.5447352D)
-        dblConvFact(8) = CDec(1013250000000D)
-        dblConvFact(9) = CDec(0.0001D)
-        dblConvFact(10) = CDec(0.617283950617284D)
-        dblConvFact(11) = CDec(0.01076391041671D)
-        dblConvFact(12) = CDec(0.000988417572186512D)
-        dblConvFact(13) = CDec(10000)
-        dblConvFact(14) = CDec(10.7639104167097D)
+        dblConvFact(3) = 10000000000000000000000000000D
+        dblConvFact(4) = 1973.52524138999D
+        dblConvFact(5) = 1273239544735.16D
+        dblConvFact(6) = 1973525241.3899D
+        dblConvFact(7) = 1273239.5447352D
+        dblConvFact(8) = 1013250000000D
+        dblConvFact(9) = 0.0001D
+        dblConvFact(10) = 0.617283950617284D
+        dblConvFact(11) = 0.01076391041671D
+        dblConvFact(12) = 0.000988417572186512D
+        dblConvFact(13) = 10000
+        dblConvFact(14) = 10.7639104167097D
         ' Survey and international square feet differ only from the sixth significant digit:
         ' 10.7638673611111 against 10.7639104167097.
-        dblConvFact(15) = CDec(10.7638673611111D)
-        dblConvFact(16) = CDec(1550.0031000062D)
-        dblConvFact(17) = CDec(0.000001D)
-        dblConvFact(18) = CDec(1)
-        dblConvFact(19) = CDec(1000000000000D)
-        dblConvFact(20) = CDec(1550003100.0062D)
-        dblConvFact(21) = CDec(0.000000386102158542446D)
-        dblConvFact(22) = CDec(0.000000386100614135356D)
-        dblConvFact(23) = CDec(1000000)
-        dblConvFact(24) = CDec(1.19599004630108D)
-        dblConvFact(25) = CDec(0.0000000107250170593154D)
-        dblConvFact(26) = CDec(0.302498653396995D)
+        dblConvFact(15) = 10.7638673611111D
+        dblConvFact(16) = 1550.0031000062D
+        dblConvFact(17) = 0.000001D
+        dblConvFact(18) = 1
+        dblConvFact(19) = 1000000000000D
+        dblConvFact(20) = 1550003100.0062D
+        dblConvFact(21) = 0.000000386102158542446D
+        dblConvFact(22) = 0.000000386100614135356D
+        dblConvFact(23) = 1000000
+        dblConvFact(24) = 1.19599004630108D
+        dblConvFact(25) = 0.0000000107250170593154D
+        dblConvFact(26) = 0.302498653396995D
     End Sub
 
     ''' <summary>
@@ -455,13 +455,13 @@ Partial Public Class frmSolteViaPPC
         cboToUnit.Items.Add("picofarad,  pF") : sToUnitText(6) = "pF"
         cboToUnit.Items.Add("statfarad") : sToUnitText(7) = "statfarad"
         'Create Conversion Factors
-        dblConvFact(1) = CDec(0.000000001D)
-        dblConvFact(2) = CDec(0.000000001D)
-        dblConvFact(3) = CDec(898755178736.818D)
-        dblConvFact(4) = CDec(1)
-        dblConvFact(5) = CDec(1000000)
-        dblConvFact(6) = CDec(1000000000)
-        dblConvFact(7) = CDec(1000000000000D)
-        dblConvFact(8) = CDec(898755178736.818D)
+        dblConvFact(1) = 0.000000001D
+        dblConvFact(2) = 0.000000001D
+        dblConvFact(3) = 898755178736.818D
+        dblConvFact(4) = 1
+        dblConvFact(5) = 1000000
+        dblConvFact(6) = 1000000000
+        dblConvFact(7) = 1000000000000D
+        dblConvFact(8) = 898755178736.818D
     End Sub
 End Class
