@@ -11,7 +11,7 @@ Partial Public Class frmSolteViaPPC
 	Friend WithEvents pnlBGroundCalcLeft As System.Windows.Forms.Panel
 	Friend WithEvents btnDecimalClose As System.Windows.Forms.Button
 	Friend WithEvents mnuResetAll As System.Windows.Forms.MenuItem
-	Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+	Friend WithEvents mnuClearListPad As System.Windows.Forms.MenuItem
 	Friend WithEvents lblCalcVersion1 As System.Windows.Forms.Label
 	Friend WithEvents lblCalcVersion2 As System.Windows.Forms.Label
 	Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem

@@ -12,12 +12,12 @@ Partial Public Class frmSolteViaPPC
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
         Me.mnuTools = New System.Windows.Forms.MenuItem
         Me.mnuRegister = New System.Windows.Forms.MenuItem
-        Me.MenuItem5 = New System.Windows.Forms.MenuItem
+        Me.mnuLicense = New System.Windows.Forms.MenuItem
         Me.mnuLicenseRegistered = New System.Windows.Forms.MenuItem
         Me.mnuLicenseUnregistered = New System.Windows.Forms.MenuItem
         Me.MenuItem3 = New System.Windows.Forms.MenuItem
         Me.mnuResetAll = New System.Windows.Forms.MenuItem
-        Me.MenuItem8 = New System.Windows.Forms.MenuItem
+        Me.mnuClearListPad = New System.Windows.Forms.MenuItem
         Me.MenuItem7 = New System.Windows.Forms.MenuItem
         Me.mnuAccuracy = New System.Windows.Forms.MenuItem
         Me.MenuItem4 = New System.Windows.Forms.MenuItem
@@ -145,10 +145,10 @@ Partial Public Class frmSolteViaPPC
         'mnuTools
         '
         Me.mnuTools.MenuItems.Add(Me.mnuRegister)
-        Me.mnuTools.MenuItems.Add(Me.MenuItem5)
+        Me.mnuTools.MenuItems.Add(Me.mnuLicense)
         Me.mnuTools.MenuItems.Add(Me.MenuItem3)
         Me.mnuTools.MenuItems.Add(Me.mnuResetAll)
-        Me.mnuTools.MenuItems.Add(Me.MenuItem8)
+        Me.mnuTools.MenuItems.Add(Me.mnuClearListPad)
         Me.mnuTools.MenuItems.Add(Me.MenuItem7)
         Me.mnuTools.MenuItems.Add(Me.mnuAccuracy)
         Me.mnuTools.MenuItems.Add(Me.MenuItem4)
@@ -161,11 +161,11 @@ Partial Public Class frmSolteViaPPC
         '
         Me.mnuRegister.Text = "Register..."
         '
-        'MenuItem5
+        'mnuLicense
         '
-        Me.MenuItem5.MenuItems.Add(Me.mnuLicenseRegistered)
-        Me.MenuItem5.MenuItems.Add(Me.mnuLicenseUnregistered)
-        Me.MenuItem5.Text = "License"
+        Me.mnuLicense.MenuItems.Add(Me.mnuLicenseRegistered)
+        Me.mnuLicense.MenuItems.Add(Me.mnuLicenseUnregistered)
+        Me.mnuLicense.Text = "License"
         '
         'mnuLicenseRegistered
         '
@@ -183,9 +183,9 @@ Partial Public Class frmSolteViaPPC
         '
         Me.mnuResetAll.Text = "Reset All"
         '
-        'MenuItem8
+        'mnuClearListPad
         '
-        Me.MenuItem8.Text = "Clear List Pad"
+        Me.mnuClearListPad.Text = "Clear List Pad"
         '
         'MenuItem7
         '

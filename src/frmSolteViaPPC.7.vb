@@ -115,7 +115,7 @@ Partial Public Class frmSolteViaPPC
         gbMnuLicenseUnregistered = False
     End Sub
 
-    Private Sub mnuClearListPad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+    Private Sub mnuClearListPad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClearListPad.Click
 
         Dim iCount As Integer
         ' 0 To 20 also clears the spare slot that IncrementListPad can fill.

@@ -21,7 +21,7 @@ Partial Public Class frmSolteViaPPC
     End Sub
 
     Friend WithEvents pnlDecimalPlaces As System.Windows.Forms.Panel
-    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLicense As System.Windows.Forms.MenuItem
     Friend WithEvents mnuAbout As System.Windows.Forms.MenuItem
     Friend WithEvents mnuRegister As System.Windows.Forms.MenuItem
     Friend WithEvents mnuAccuracy As System.Windows.Forms.MenuItem
@@ -99,7 +99,7 @@ Partial Public Class frmSolteViaPPC
 
     Private bProgramInitialized As Boolean
     Private bProgramDeActivated As Boolean
-    Private bcboUnitUpate As Boolean
+    Private bcboUnitUpdate As Boolean
 
     ''' <summary>
     ''' String fields that are never assigned start as Nothing, not as an empty string, so checks

@@ -27,7 +27,7 @@ Public Class ListPadTests
         Run(Sub(form)
                 form.mnuViewListPad.PerformClick()
                 Press(form.btn1, form.btnListPadRecord, form.btn2, form.btnListPadRecord)
-                form.MenuItem8.PerformClick()
+                form.mnuClearListPad.PerformClick()
                 Assert.Empty(form.lstListPad.Items)
             End Sub)
         Dim records = IO.File.ReadAllLines(SettingsFile).Where(Function(line) line.StartsWith("/NumberRecord"))
