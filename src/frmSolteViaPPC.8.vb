@@ -21,7 +21,7 @@ Partial Public Class frmSolteViaPPC
     Private Sub cboUnit1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboUnit1.SelectedIndexChanged
         ' This gate also stops the event that fires when GetToFromHistory sets SelectedIndex, so
         ' restoring a category does not re-record it.
-        If bcboUnitUpate = False Then Exit Sub
+        If bcboUnitUpdate = False Then Exit Sub
         btnRecordUnit1.Text = ""
         btnRecordUnit1.Text = sFromUnitText(cboUnit1.SelectedIndex)
         ' History is stored by from/to role, not by combo. When box 2 is the entry box, cboUnit2
@@ -35,7 +35,7 @@ Partial Public Class frmSolteViaPPC
     ''' entries as the from-unit array, so either can label either button.
     ''' </summary>
     Private Sub cboUnit2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboUnit2.SelectedIndexChanged
-        If bcboUnitUpate = False Then Exit Sub
+        If bcboUnitUpdate = False Then Exit Sub
         btnRecordUnit2.Text = ""
         btnRecordUnit2.Text = sToUnitText(cboUnit2.SelectedIndex)
         RecordHistory()
@@ -171,7 +171,7 @@ Partial Public Class frmSolteViaPPC
             Try
                 ' This stops the combo handlers from recording while the saved selections are
                 ' applied.
-                bcboUnitUpate = False
+                bcboUnitUpdate = False
                 cboFromUnit.SelectedIndex = iFromUnitHistory(Me.cboConvertCat.SelectedIndex)
                 cboToUnit.SelectedIndex = iToUnitHistory(Me.cboConvertCat.SelectedIndex)
             Catch ex As ArgumentOutOfRangeException
@@ -182,7 +182,7 @@ Partial Public Class frmSolteViaPPC
             ' Both label arrays hold the same entries, so the result is the same.
             btnRecordUnit1.Text = sFromUnitText(cboUnit1.SelectedIndex)
             btnRecordUnit2.Text = sToUnitText(cboUnit2.SelectedIndex)
-            bcboUnitUpate = True
+            bcboUnitUpdate = True
         Catch ex As Exception
             SetDefaultInitParameters()
         End Try

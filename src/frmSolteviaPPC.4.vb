@@ -16,7 +16,7 @@ Partial Public Class frmSolteViaPPC
     ''' selecting "Calculator" raises SelectedIndexChanged, and that builds the calculator view from
     ''' the loaded settings.
     ''' </summary>
-    Private Sub frmSolteviaPPC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSolteViaPPC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.bCalculate = False
         Me.AddCategory()
