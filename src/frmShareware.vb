@@ -15,7 +15,6 @@ Public Class frmShareware
     End Sub
 
     Dim sShareware As String
-    Dim sAddress As String
 
     Private Sub frmShareware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
