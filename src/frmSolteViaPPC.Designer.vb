@@ -1,3 +1,6 @@
+Option Strict Off
+Option Explicit On
+
 Partial Class frmSolteViaPPC
     Inherits System.Windows.Forms.Form
 
@@ -52,4 +55,16 @@ Partial Class frmSolteViaPPC
     Friend WithEvents btnM2R As System.Windows.Forms.Button
     Friend WithEvents btnM2S As System.Windows.Forms.Button
     Friend WithEvents btnM2Plus As System.Windows.Forms.Button
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents lblCalcBackgroundClear As System.Windows.Forms.Label
+    Friend WithEvents pnlDecimalRadio As System.Windows.Forms.Panel
+    Friend WithEvents pnlCalcVersion As System.Windows.Forms.Panel
+    Friend WithEvents btnComma As System.Windows.Forms.Button
+    Friend WithEvents pnlBGroundCalcLeft As System.Windows.Forms.Panel
+    Friend WithEvents btnDecimalClose As System.Windows.Forms.Button
+    Friend WithEvents mnuResetAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuClearListPad As System.Windows.Forms.MenuItem
+    Friend WithEvents lblCalcVersion1 As System.Windows.Forms.Label
+    Friend WithEvents lblCalcVersion2 As System.Windows.Forms.Label
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
 End Class

@@ -412,6 +412,4 @@ Partial Public Class frmSolteViaPPC
 
 #End Region
 
-    Private Delegate Sub FormatInputNumberEventHandler()
-
 End Class

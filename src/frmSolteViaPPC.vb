@@ -1,3 +1,5 @@
+'reference => Microsoft.WindowsCE.Forms
+
 Partial Public Class frmSolteViaPPC
     Inherits System.Windows.Forms.Form
 
@@ -207,5 +209,6 @@ Partial Public Class frmSolteViaPPC
     ''' RaiseEvent does nothing when no handler is attached.
     ''' </summary>
     Private Event FormatInputNumber As FormatInputNumberEventHandler
+    Private Delegate Sub FormatInputNumberEventHandler()
 
 End Class

@@ -1,6 +1,0 @@
-'reference => Microsoft.WindowsCE.Forms
-
-Partial Public Class frmSolteViaPPC
-    Inherits System.Windows.Forms.Form
-
-End Class
