@@ -437,7 +437,7 @@ Partial Public Class frmSolteViaPPC
 
             Exit Sub
 
-        Catch eee As Exception
+        Catch ex As Exception
             Console.WriteLine("Could not write initialization file to current directory location. Check directory permission " & _
                               "where SolteVia.ext resides and retry. Thank-you.", "Initialization File Directory")
         Finally
@@ -698,11 +698,11 @@ Partial Public Class frmSolteViaPPC
                 End If
             End If
 
-        Catch eee As System.OverflowException
+        Catch ex As System.OverflowException
             ClearCalc()
             lblCalcMessage.Text = "Exceeds 1E+-28"
 
-        Catch eeee As Exception
+        Catch ex As Exception
 
             MessageBox.Show("Number format error.  Press OK to All Clear.", "Number Format Error", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
             AllClear()
